@@ -97,7 +97,7 @@ Public Class frmFindPoly
             MsgBox("Find Poly is already running.")
             End
         End If
-        If IO.File.Exists("findpoly.chm") = False Then
+        If IO.File.Exists("Findpoly.chm") = False Then
             btnHelp.Enabled = False
         End If
         ' Resolved once against the working directory at load, so it keeps pointing at the same

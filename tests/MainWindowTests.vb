@@ -39,4 +39,19 @@ Public Class MainWindowTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub HelpIsEnabledOnlyWithTheHelpFileInTheWorkingFolder()
+        Assert.True(F.btnHelp.Enabled)
+        Dim folder As String = IO.Directory.GetCurrentDirectory()
+        IO.Directory.SetCurrentDirectory(IO.Path.GetTempPath())
+        Try
+            Using other As New frmFindPoly()
+                other.Show()
+                Assert.False(other.btnHelp.Enabled)
+            End Using
+        Finally
+            IO.Directory.SetCurrentDirectory(folder)
+        End Try
+    End Sub
+
 End Class
