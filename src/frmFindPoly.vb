@@ -755,6 +755,7 @@ Public Class frmFindPoly
         ' Split on commas. Empty pieces, for example from a trailing or doubled comma, are skipped
         ' below and do not take up a slot.
         Dim array_of_coins() As String = text.Split(my_char_array)
+        ReDim original_global_coeffs(8)
         i = 0
         For Each canadian_coin In array_of_coins
             If canadian_coin.Length > 0 Then

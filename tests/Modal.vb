@@ -3,37 +3,52 @@ Imports Xunit
 
 ''' <summary>
 ''' Answers the modal windows that an action opens. A timer started before the action hands each
-''' new window, in turn, to the next answer.
+''' new window, in turn, to the next answer; a window beyond the answers, or one that an answer
+''' left open, is closed so that the test fails instead of waiting.
 ''' </summary>
 Module Modal
 
     Public Sub Answer(ByVal act As Action, ByVal ParamArray answers() As Action(Of Form))
         Dim seen As New List(Of Form)(Application.OpenForms.Cast(Of Form)())
         Dim answered As Integer = 0
+        Dim waited As Integer = 0
+        Dim stuck As Boolean = False
         Dim t As New Timer With {.Interval = 300}
         AddHandler t.Tick,
             Sub()
-                Dim f As Form = Application.OpenForms(Application.OpenForms.Count - 1)
-                If seen.Contains(f) OrElse Not f.Visible Then Return
+                Dim f As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(o) o.Visible AndAlso Not seen.Contains(o))
+                If f Is Nothing Then
+                    waited += 1
+                    If waited > 5 AndAlso answered > 0 AndAlso seen.Last().Visible Then
+                        stuck = True
+                        seen.Last().Close()
+                    End If
+                    Return
+                End If
                 seen.Add(f)
+                waited = 0
                 answered += 1
-                If answered = answers.Length Then t.Stop()
-                answers(answered - 1)(f)
+                If answered > answers.Length Then
+                    f.Close()
+                Else
+                    answers(answered - 1)(f)
+                End If
             End Sub
         t.Start()
         Try
             act()
         Finally
-            t.Stop()
+            t.Dispose()
         End Try
+        Assert.False(stuck, "A window stayed open after its answer.")
         Assert.Equal(answers.Length, answered)
     End Sub
 
     ''' <summary>
-    ''' Raises a key press on a window, as typing it there would.
+    ''' Raises one of a control's events through its protected On... method, as Windows would.
     ''' </summary>
-    Public Sub Press(ByVal c As Control, ByVal key As Char)
-        GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New KeyPressEventArgs(key)})
+    Public Sub Raise(ByVal c As Control, ByVal method As String, ByVal e As EventArgs)
+        GetType(Control).GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
     End Sub
 
     ''' <summary>
