@@ -230,21 +230,36 @@ Public Class MainWindowTests
         Next
     End Sub
 
+    ''' <summary>
+    ''' The Print button, then Alt+P and Ctrl+P released on a focused button, as a key press reaches it.
+    ''' </summary>
     <Fact>
-    Public Sub PrintShowsPageSetupThenThePreviewOfTheCapture()
+    Public Sub PrintAndItsKeysShowPageSetupThenThePreviewOfTheCapture()
         LoadPoly(Cubic)
-        Dim pages As Integer = 0
-        Answer(Sub() F.btnPrintScreen.PerformClick(),
-               Sub(setup) All(setup).OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick(),
-               Sub(preview)
-                   Dim document As Printing.PrintDocument = CType(preview, PrintPreviewDialog).Document
-                   Dim controller As New Printing.PreviewPrintController()
-                   document.PrintController = controller
-                   document.Print()
-                   pages = controller.GetPreviewPageInfo().Length
-                   preview.Close()
-               End Sub)
-        Assert.Equal(1, pages)
+        F.btnPlotPoly.Focus()
+        For Each press As Action In {Sub() F.btnPrintScreen.PerformClick(),
+                                     Sub() KeyUp(F.btnPlotPoly, Keys.P Or Keys.Alt),
+                                     Sub() KeyUp(F.btnPlotPoly, Keys.P Or Keys.Control)}
+            Dim pages As Integer = 0
+            Answer(press,
+                   Sub(setup) All(setup).OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick(),
+                   Sub(preview)
+                       Dim document As Printing.PrintDocument = CType(preview, PrintPreviewDialog).Document
+                       Dim controller As New Printing.PreviewPrintController()
+                       document.PrintController = controller
+                       document.Print()
+                       pages = controller.GetPreviewPageInfo().Length
+                       preview.Close()
+                   End Sub)
+            Assert.Equal(1, pages)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Hands the control a WM_KEYUP message of the keys, the way Mono passes on a key released on it.
+    ''' </summary>
+    Private Shared Sub KeyUp(ByVal c As Control, ByVal keys As Keys)
+        GetType(Control).GetMethod("ProcessKeyMessage", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {System.Windows.Forms.Message.Create(c.Handle, &H101, New IntPtr(keys), IntPtr.Zero)})
     End Sub
 
     <Fact>
