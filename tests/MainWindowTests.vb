@@ -259,7 +259,7 @@ Public Class MainWindowTests
     ''' Hands the control a WM_KEYUP message of the keys, the way Mono passes on a key released on it.
     ''' </summary>
     Private Shared Sub KeyUp(ByVal c As Control, ByVal keys As Keys)
-        GetType(Control).GetMethod("ProcessKeyMessage", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {System.Windows.Forms.Message.Create(c.Handle, &H101, New IntPtr(keys), IntPtr.Zero)})
+        Raise(c, "ProcessKeyMessage", System.Windows.Forms.Message.Create(c.Handle, &H101, New IntPtr(keys), IntPtr.Zero))
     End Sub
 
     <Fact>

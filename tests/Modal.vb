@@ -45,9 +45,10 @@ Module Modal
     End Sub
 
     ''' <summary>
-    ''' Raises one of a control's events through its protected On... method, as Windows would.
+    ''' Raises one of a control's events through its protected On... method, or hands it a key
+    ''' message through ProcessKeyMessage, as Windows would.
     ''' </summary>
-    Public Sub Raise(ByVal c As Control, ByVal method As String, ByVal e As EventArgs)
+    Public Sub Raise(ByVal c As Control, ByVal method As String, ByVal e As Object)
         GetType(Control).GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
     End Sub
 
