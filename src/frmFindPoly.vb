@@ -181,6 +181,7 @@ Public Class frmFindPoly
             P.Color = Color.Black
             e.Graphics.DrawPath(P, z)
         Next z
+        P.Dispose()
     End Sub
 #End Region
 
@@ -212,7 +213,7 @@ Public Class frmFindPoly
             Exit Sub
         End If
         extension = GetExtension(OpenFileDialog1.FileName)
-        If extension <> "fpw" Then
+        If LCase(extension) <> "fpw" Then
             Exit Sub
         End If
         print_poly("Got here")
@@ -250,6 +251,9 @@ Public Class frmFindPoly
 
 #Region " Evaluates Polynomial "
     Private Sub btnEvaluate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEvaluate.Click
+        If IsNumeric(txtX.Text) = False Then
+            txtX.Text = "0"
+        End If
         ddpoly(global_coeffs, global_degree, CDbl(txtX.Text), 2)
         txtValuepx.Text = global_y_value(0).ToString("F4")
         txtValuepx.Text = strip_trailing_zeros(txtValuepx.Text)
@@ -276,13 +280,13 @@ Public Class frmFindPoly
     Private Sub btnRoot_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRoot.Click
         Dim temp_string As String
         txtRoot.Text = ""
-        If txtX_Left.Text = "" Then
+        If IsNumeric(txtX_Left.Text) = False Then
             txtX_Left.Text = "0"
         End If
-        If txtX_Right.Text = "" Then
+        If IsNumeric(txtX_Right.Text) = False Then
             txtX_Right.Text = "0"
         End If
-        ' Empty bounds became "0" above, so two empty boxes are caught here as equal.
+        ' Bounds holding no number became "0" above, so two such boxes are caught here as equal.
         If CDbl(txtX_Left.Text) = CDbl(txtX_Right.Text) Then
             MsgBox("Left and right values must be different")
             Exit Sub
@@ -306,10 +310,10 @@ Public Class frmFindPoly
 #Region " Finds Root of First Derivative of Polynomial "
     Private Sub btnRoot1st_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRoot1st.Click
         Dim temp_string As String
-        If txtX_Left1st.Text = "" Then
+        If IsNumeric(txtX_Left1st.Text) = False Then
             txtX_Left1st.Text = "0"
         End If
-        If txtX_Right1st.Text = "" Then
+        If IsNumeric(txtX_Right1st.Text) = False Then
             txtX_Right1st.Text = "0"
         End If
         txtRoot1st.Text = ""
@@ -335,10 +339,10 @@ Public Class frmFindPoly
 #Region " Finds Root of Second Derivative of Polynomial "
     Private Sub btnRoot2nd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRoot2nd.Click
         Dim temp_string As String
-        If txtX_Left2nd.Text = "" Then
+        If IsNumeric(txtX_Left2nd.Text) = False Then
             txtX_Left2nd.Text = "0"
         End If
-        If txtX_Right2nd.Text = "" Then
+        If IsNumeric(txtX_Right2nd.Text) = False Then
             txtX_Right2nd.Text = "0"
         End If
         txtRoot2nd.Text = ""
@@ -366,13 +370,13 @@ Public Class frmFindPoly
         Dim strP_of_X As String
         Dim x As Integer
         Dim i As Integer
-        If txtRCoeff0.Text = "" Then
+        If IsNumeric(txtRCoeff0.Text) = False Then
             txtRCoeff0.Text = "0"
         End If
-        If txtRCoeff1.Text = "" Then
+        If IsNumeric(txtRCoeff1.Text) = False Then
             txtRCoeff1.Text = "0"
         End If
-        If txtRCoeff2.Text = "" Then
+        If IsNumeric(txtRCoeff2.Text) = False Then
             txtRCoeff2.Text = "0"
         End If
         If CInt(txtRCoeff2.Text) = 0 And CInt(txtRCoeff1.Text) = 0 Then
@@ -418,6 +422,9 @@ Public Class frmFindPoly
         Next
         print_poly("B")
         reset_text()
+        If (Check_Limits() = False) Then
+            Exit Sub
+        End If
         clear_graphics()
         plot(0)
         global_repaint = True
@@ -430,6 +437,9 @@ Public Class frmFindPoly
     Private Sub btnRestore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRestore.Click
         set_coeffs()
         reset_text()
+        If (Check_Limits() = False) Then
+            Exit Sub
+        End If
         clear_graphics()
         plot(0)
         global_repaint = True
@@ -440,28 +450,28 @@ Public Class frmFindPoly
 
 #Region " Checks Given Polynomial with Original Polynomial "
     Private Sub btnGuess_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGuess.Click
-        If txtX7.Text = "" Then
+        If IsNumeric(txtX7.Text) = False Then
             txtX7.Text = "0"
         End If
-        If txtX6.Text = "" Then
+        If IsNumeric(txtX6.Text) = False Then
             txtX6.Text = "0"
         End If
-        If txtX5.Text = "" Then
+        If IsNumeric(txtX5.Text) = False Then
             txtX5.Text = "0"
         End If
-        If txtX4.Text = "" Then
+        If IsNumeric(txtX4.Text) = False Then
             txtX4.Text = "0"
         End If
-        If txtX3.Text = "" Then
+        If IsNumeric(txtX3.Text) = False Then
             txtX3.Text = "0"
         End If
-        If txtX2.Text = "" Then
+        If IsNumeric(txtX2.Text) = False Then
             txtX2.Text = "0"
         End If
-        If txtX1.Text = "" Then
+        If IsNumeric(txtX1.Text) = False Then
             txtX1.Text = "0"
         End If
-        If txtX0.Text = "" Then
+        If IsNumeric(txtX0.Text) = False Then
             txtX0.Text = "0"
         End If
         If Anything_to_check() = False Then
@@ -555,8 +565,8 @@ Public Class frmFindPoly
         If CType(sender, TextBox).Text.IndexOf("-") = -1 Or CType(sender, TextBox).Text.IndexOf("-") = 0 Then
         Else
             MsgBox("Invalid entry")
-            ' A '-' anywhere but first is refused by removing the last character of the text.
-            CType(sender, TextBox).Text = CType(sender, TextBox).Text.Substring(0, CType(sender, TextBox).Text.Length() - 1)
+            ' A '-' anywhere but first is refused by removing the '-' from the text.
+            CType(sender, TextBox).Text = CType(sender, TextBox).Text.Replace("-", "")
         End If
     End Sub
 
@@ -711,6 +721,7 @@ Public Class frmFindPoly
         Dim CurrentGraphic As Graphics
         CurrentGraphic = PictureBox1.CreateGraphics()
         CurrentGraphic.Clear(PictureBox1.BackColor)
+        CurrentGraphic.Dispose()
         ' Stops PictureBox1_Paint from redrawing paths left in Plots until something is plotted
         ' again.
         global_repaint = False
@@ -1104,16 +1115,16 @@ Public Class frmFindPoly
 #Region " Checks Plot Range of Plot For Acceptance Upwards "
     Private Function Check_Limits() As Boolean
         Dim temp_string As String
-        If txtXMin.Text = "" Then
+        If IsNumeric(txtXMin.Text) = False Then
             txtXMin.Text = "0"
         End If
-        If txtXMax.Text = "" Then
+        If IsNumeric(txtXMax.Text) = False Then
             txtXMax.Text = "0"
         End If
-        If txtYMin.Text = "" Then
+        If IsNumeric(txtYMin.Text) = False Then
             txtYMin.Text = "0"
         End If
-        If txtYMax.Text = "" Then
+        If IsNumeric(txtYMax.Text) = False Then
             txtYMax.Text = "0"
         End If
         ' Equal limits would make the scale in plot divide by zero.
@@ -1138,6 +1149,11 @@ Public Class frmFindPoly
             If CDbl(txtXMax.Text) > CDbl("5") Then
                 txtXMax.Text = "5"
             End If
+            ' A range that does not reach inside -5 to 5 is left empty or reversed by the clamping.
+            If CDbl(txtXMin.Text) >= CDbl(txtXMax.Text) Then
+                MsgBox("Minimum x must be less than 5 and maximum x more than -5")
+                Return False
+            End If
             Check_Limits = True
         End If
     End Function
@@ -1151,6 +1167,7 @@ Public Class frmFindPoly
         Dim CurrentGraphic As Graphics
         CurrentGraphic = PictureBox1.CreateGraphics()
         CurrentGraphic.Clear(PictureBox1.BackColor)
+        CurrentGraphic.Dispose()
         Plots.Clear()
         Global_Axes.Clear()
     End Sub
@@ -1198,6 +1215,7 @@ Public Class frmFindPoly
             Y = CSng(global_y_value(type))
             If Double.IsInfinity(Y) Or Double.IsNaN(Y) Then
                 MsgBox("Can't plot this function in the specified range!")
+                CurrentGraphic.Dispose()
                 Exit Sub
             End If
         Next X_count
@@ -1267,10 +1285,12 @@ Public Class frmFindPoly
         Try
             CurrentGraphic.DrawPath(Pline, gp)
             Plots.Add(gp)
-            CurrentGraphic.Dispose()
             global_show_coordinates = True
         Catch ex As Exception
             MsgBox("Numbers too large. Cannot draw")
+        Finally
+            CurrentGraphic.Dispose()
+            Pline.Dispose()
         End Try
     End Sub
 #End Region
@@ -1327,6 +1347,7 @@ Public Class frmFindPoly
         ' the GetDC above.
         Graph.ReleaseHdc(hds)
         ReleaseDC(0, hdw)
+        Graph.Dispose()
         Return CTRL_screenshot
     End Function
     Private Sub btnPrintScreen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrintScreen.Click
@@ -1343,6 +1364,7 @@ Public Class frmFindPoly
             ppvw.Document = PD
             ppvw.ShowDialog()
         End If
+        bmp.Dispose()
     End Sub
     Private WithEvents PD As System.Drawing.Printing.PrintDocument
     Private Sub PD_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PD.PrintPage

@@ -146,8 +146,12 @@ Public Class MainWindowTests
         F.txtXMax.Text = "-9"
         Answer(Sub() F.btnPlotPoly.PerformClick())
         Assert.Equal({"-5", "3"}, {F.txtXMin.Text, F.txtXMax.Text})
+        F.txtXMin.Text = "-10"
+        F.txtXMax.Text = "-7"
+        Assert.Contains("Minimum x must be less than 5 and maximum x more than -5", Message(Sub() F.btnPlotPoly.PerformClick()))
+        F.txtXMax.Text = "3"
         F.txtYMin.Text = ""
-        F.txtYMax.Text = ""
+        F.txtYMax.Text = "-"
         Assert.Contains("Minimum and maximum values must be different", Message(Sub() F.btnPlotPoly.PerformClick()))
         Assert.Equal({"0", "0"}, {F.txtYMin.Text, F.txtYMax.Text})
     End Sub
@@ -156,6 +160,8 @@ Public Class MainWindowTests
     Public Sub EvaluatesThePolynomialAndItsDerivatives()
         LoadPoly(Cubic)
         Evaluate("0", "-6", "11", "-12")
+        Evaluate("-", "-6", "11", "-12")
+        Assert.Equal("0", F.txtX.Text)
     End Sub
 
     <Fact>
@@ -175,6 +181,10 @@ Public Class MainWindowTests
         F.txtX_Right.Text = "5"
         F.btnRoot.PerformClick()
         Assert.Equal("Failed", F.txtRoot.Text)
+        F.txtX_Left.Text = "."
+        F.txtX_Right.Text = "1.5"
+        F.btnRoot.PerformClick()
+        Assert.Equal({"0", "1"}, {F.txtX_Left.Text, F.txtRoot.Text})
         F.txtX_Left1st.Text = ""
         F.txtX_Right1st.Text = ""
         Assert.Contains("Left and right values must be different", Message(Sub() F.btnRoot1st.PerformClick()))
@@ -185,8 +195,10 @@ Public Class MainWindowTests
         LoadPoly(Cubic)
         F.txtRCoeff1.Text = "1"
         F.txtRCoeff0.Text = "-1"
+        F.txtXMin.Text = ""
         Answer(Sub() F.btnReduce.PerformClick())
         Assert.Equal("Original Polynomial/(x-1)", F.txtCurrentPoly.Text)
+        Assert.Equal("0", F.txtXMin.Text)
         Assert.True(F.btnRestore.Enabled)
         Evaluate("0", "6", "-5", "2")
         F.txtRCoeff2.Text = "1"
@@ -195,8 +207,10 @@ Public Class MainWindowTests
         Answer(Sub() F.btnReduce.PerformClick())
         Assert.Equal("Original Polynomial/(x-1)/(x^2-5x+6)", F.txtCurrentPoly.Text)
         Evaluate("0", "1", "0", "0")
-        F.btnRestore.PerformClick()
+        F.txtYMax.Text = ""
+        Answer(Sub() F.btnRestore.PerformClick())
         Assert.Equal("Original Polynomial", F.txtCurrentPoly.Text)
+        Assert.Equal("0", F.txtYMax.Text)
         Evaluate("0", "-6", "11", "-12")
         F.txtRCoeff2.Text = "0"
         F.txtRCoeff1.Text = "1"
@@ -206,12 +220,15 @@ Public Class MainWindowTests
         F.txtRCoeff1.Text = ""
         F.txtRCoeff0.Text = ""
         Assert.Contains("Please enter a polynomial", Message(Sub() F.btnReduce.PerformClick()))
+        F.txtRCoeff1.Text = "-"
+        Assert.Contains("Please enter a polynomial", Message(Sub() F.btnReduce.PerformClick()))
         Assert.Equal("Original Polynomial", F.txtCurrentPoly.Text)
     End Sub
 
     <Fact>
     Public Sub GuessOpensSuccessOrTryAgainWhichCloseOnEnterOrEscape()
         LoadPoly(Cubic)
+        F.txtX7.Text = "-"
         Assert.Contains("No polynomial to guess", Message(Sub() F.btnGuess.PerformClick()))
         F.txtX3.Text = "1"
         F.txtX2.Text = "-6"
