@@ -107,7 +107,7 @@ Public Class frmFindPoly
         global_degree = 7
         global_Xmin = mstrXMIN
         global_Ymin = mstrYMIN
-        global_Xmax = "5"
+        global_Xmax = mstrXMAX
         global_Ymax = mstrYMAX
         global_repaint = False
         global_show_coordinates = False
@@ -188,9 +188,8 @@ Public Class frmFindPoly
 #Region " Exit Method "
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         Dim intResponse As Integer
-        ' Style 4 asks Yes/No, and 6 is the Yes result.
-        intResponse = MsgBox("Are you sure you want to exit?", 4, "Find Poly")
-        If intResponse = 6 Then
+        intResponse = MsgBox("Are you sure you want to exit?", MsgBoxStyle.YesNo, "Find Poly")
+        If intResponse = MsgBoxResult.Yes Then
             Me.Close()
         Else
             Exit Sub
@@ -647,7 +646,7 @@ Public Class frmFindPoly
         txtX0.Text = "0"
         txtXMin.Text = mstrXMIN
         txtYMin.Text = mstrYMIN
-        txtXMax.Text = "5"
+        txtXMax.Text = mstrXMAX
         txtYMax.Text = mstrYMAX
         txtX_Left.Text = "0"
         txtX_Right.Text = "1"
@@ -1146,8 +1145,8 @@ Public Class frmFindPoly
             If CDbl(txtXMin.Text) < CDbl(mstrXMIN) Then
                 txtXMin.Text = mstrXMIN
             End If
-            If CDbl(txtXMax.Text) > CDbl("5") Then
-                txtXMax.Text = "5"
+            If CDbl(txtXMax.Text) > CDbl(mstrXMAX) Then
+                txtXMax.Text = mstrXMAX
             End If
             ' A range that does not reach inside -5 to 5 is left empty or reversed by the clamping.
             If CDbl(txtXMin.Text) >= CDbl(txtXMax.Text) Then
