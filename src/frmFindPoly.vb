@@ -81,10 +81,10 @@ Public Class frmFindPoly
 #End Region
 
 #Region " Module Code for Picture Box Tooltip "
-    Private DemoPictureBoxToolTip As New ToolTip
+    Private PictureBox1ToolTip As New ToolTip
 #End Region
 
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmFindPoly_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim strName As String
         Dim strFileOnly As String
         Dim pProcess() As Process
@@ -111,18 +111,18 @@ Public Class frmFindPoly
         global_Ymax = mstrYMAX
         global_repaint = False
         global_show_coordinates = False
-        DemoPictureBoxToolTip.SetToolTip(PictureBox1, "New")
-        DemoPictureBoxToolTip.AutoPopDelay = 500
-        DemoPictureBoxToolTip.InitialDelay = 100
-        DemoPictureBoxToolTip.ReshowDelay = 0
-        DemoPictureBoxToolTip.ShowAlways = True
+        PictureBox1ToolTip.SetToolTip(PictureBox1, "New")
+        PictureBox1ToolTip.AutoPopDelay = 500
+        PictureBox1ToolTip.InitialDelay = 100
+        PictureBox1ToolTip.ReshowDelay = 0
+        PictureBox1ToolTip.ShowAlways = True
     End Sub
 
-    Private Sub Form1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
+    Private Sub frmFindPoly_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
     End Sub
 
 #Region " ScreenShot Code "
-    Private Sub Form1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
+    Private Sub frmFindPoly_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
         ' Alt + P
         If e.KeyCode = Keys.P And e.Alt Then
             bmp = CreateScreenshot(captureArea.Form)
@@ -514,7 +514,7 @@ Public Class frmFindPoly
 #End Region
 
 #Region " Plots Original Polynomial and Its Derivatives "
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPlotAll.Click
+    Private Sub btnPlotAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPlotAll.Click
         If (Check_Limits() = False) Then
             Exit Sub
         End If
@@ -761,20 +761,20 @@ Public Class frmFindPoly
         my_char_array = need_comma.ToCharArray
         text = Transform(text, "FindPoly")
         Dim i As Integer
-        Dim canadian_coin As String
+        Dim piece As String
         ' Split on commas. Empty pieces, for example from a trailing or doubled comma, are skipped
         ' below and do not take up a slot.
-        Dim array_of_coins() As String = text.Split(my_char_array)
+        Dim pieces() As String = text.Split(my_char_array)
         ReDim original_global_coeffs(8)
         i = 0
-        For Each canadian_coin In array_of_coins
-            If canadian_coin.Length > 0 Then
+        For Each piece In pieces
+            If piece.Length > 0 Then
                 ' Values fill slots in file order, so the first value is the constant term. The
                 ' array has 9 slots, so a tenth value is out of range.
-                original_global_coeffs(i) = CInt(canadian_coin)
+                original_global_coeffs(i) = CInt(piece)
                 i += 1
             End If
-        Next canadian_coin
+        Next piece
     End Sub
 #End Region
 
@@ -1295,11 +1295,11 @@ Public Class frmFindPoly
 #End Region
 
 #Region " Displays Coordinates of Current Point "
-    Private Sub DemoPictureBox_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseMove
+    Private Sub PictureBox1_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseMove
         Dim x_disp, y_disp As Single
         Dim x_str, y_str As String
         If global_show_coordinates = False Then
-            DemoPictureBoxToolTip.SetToolTip(PictureBox1, "")
+            PictureBox1ToolTip.SetToolTip(PictureBox1, "")
             Exit Sub
         End If
         ' Inverse of the plot mapping, using the limits of the last plot. Example: with a width of
@@ -1308,7 +1308,7 @@ Public Class frmFindPoly
         y_disp = -(global_Ymax - global_Ymin) * e.Y / PictureBox1.Height + global_Ymax
         x_str = FormatNumber(x_disp, 3)
         y_str = FormatNumber(y_disp, 3)
-        DemoPictureBoxToolTip.SetToolTip(PictureBox1, x_str + "," + y_str)
+        PictureBox1ToolTip.SetToolTip(PictureBox1, x_str + "," + y_str)
     End Sub
 #End Region
 

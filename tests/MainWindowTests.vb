@@ -281,7 +281,7 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub MouseOverThePlotShowsItsCoordinates()
-        Dim tip As ToolTip = CType(GetType(frmFindPoly).GetField("DemoPictureBoxToolTip", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(F), ToolTip)
+        Dim tip As ToolTip = CType(GetType(frmFindPoly).GetField("PictureBox1ToolTip", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(F), ToolTip)
         Dim centre As New MouseEventArgs(MouseButtons.None, 0, 200, 200, 0)
         LoadPoly(Cubic)
         Raise(F.PictureBox1, "OnMouseMove", centre)
