@@ -755,16 +755,12 @@ Public Class frmFindPoly
 
 #Region " Decodes Contents of FPW file "
     Private Sub Decode_Coefficients(ByVal text As String)
-        Dim my_char_array() As Char
-        Dim need_comma As String
-        need_comma = ","
-        my_char_array = need_comma.ToCharArray
         text = Transform(text, "FindPoly")
         Dim i As Integer
         Dim piece As String
         ' Split on commas. Empty pieces, for example from a trailing or doubled comma, are skipped
         ' below and do not take up a slot.
-        Dim pieces() As String = text.Split(my_char_array)
+        Dim pieces() As String = text.Split(","c)
         ReDim original_global_coeffs(8)
         i = 0
         For Each piece In pieces
@@ -833,7 +829,6 @@ Public Class frmFindPoly
         Dim coeff2 As String
         Dim coeff1 As String
         Dim coeff0 As String
-        Dim constructed_string As String
         Dim P_of_X As String
         If rglobal_degree = 1 Then
             If rglobal_coeffs(1) = 1 Then
@@ -894,9 +889,8 @@ Public Class frmFindPoly
             End If
             P_of_X = coeff2 + coeff1 + coeff0
         End If
-        constructed_string = P_of_X
         print_poly(P_of_X)
-        Return (constructed_string)
+        Return (P_of_X)
     End Function
 #End Region
 
@@ -1230,8 +1224,8 @@ Public Class frmFindPoly
         ' lands at pixel 0.
         World.Translate(-Xmin, -Ymax)
         ' Start things rolling
-        gp3.AddLine(New PointF(Xmin, CSng(0)), New PointF(Xmax, CSng(0)))
-        gp2.AddLine(New PointF(0, CSng(Ymax)), New PointF(CSng(0), CSng(Ymin)))
+        gp3.AddLine(New PointF(Xmin, 0), New PointF(Xmax, 0))
+        gp2.AddLine(New PointF(0, Ymax), New PointF(0, Ymin))
         If type = 0 Then
             Pline = New Pen(Color.Red, PixSize)
         End If
@@ -1367,13 +1361,11 @@ Public Class frmFindPoly
     End Sub
     Private WithEvents PD As System.Drawing.Printing.PrintDocument
     Private Sub PD_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PD.PrintPage
-        Dim img As Image
-        img = bmp
         ' Centres the image on the page. Math.Max keeps an image wider or taller than the page at
         ' the edge instead of a negative offset. Example: page 850, image 800 gives x = 25.
-        Dim x As Integer = Math.Max(0, (e.PageSettings.Bounds.Width - img.Width) / 2)
-        Dim y As Integer = Math.Max(0, (e.PageSettings.Bounds.Height - img.Height) / 2)
-        e.Graphics.DrawImage(img, x, y)
+        Dim x As Integer = Math.Max(0, (e.PageSettings.Bounds.Width - bmp.Width) / 2)
+        Dim y As Integer = Math.Max(0, (e.PageSettings.Bounds.Height - bmp.Height) / 2)
+        e.Graphics.DrawImage(bmp, x, y)
     End Sub
 #End Region
 #End Region
